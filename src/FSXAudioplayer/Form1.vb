@@ -39,6 +39,14 @@ Public Class Form1
     ''' parks the music player at Point0.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Userfolder = Application.UserAppDataPath
+        История_папок = Path.Combine(Userfolder, "folder")
+        Последняя_проигрываемая_папка = Path.Combine(Userfolder, "Lastfolder")
+        Радио_папка = "Radio"
+        Вокзал_папка = "Terminal"
+        Point1 = MediaPlayer_Музыка.Location
+        Point0 = New Point(0, TabPage5.Height)
+        Минимальная_длина_тэга_до_автоскроллинга = CInt(Label1_tag.Width / 5.8)
         ' Missing folders are removed from the history before it fills the folder list.
         If File.Exists(История_папок) Then
             Удаление_несуществующих_путей_из_файла_folder()
@@ -158,6 +166,7 @@ Public Class Form1
     Private Sub Список_файлов(ByVal список As String)
         ComboBox2.Items.Clear()
         Dim Массив_Файлы() As String = Directory.GetFiles(список)
+        ReDim Файлы_плейлиста(Массив_Файлы.Length - 1), Изображения(Массив_Файлы.Length - 1)
         Число_файлов_в_папке = 0
         Число_изображений_в_папке = 0
         For Each Файл As String In Массив_Файлы
@@ -545,6 +554,7 @@ Public Class Form1
                 Dim Выбранная_папка_с_изображениями As String = FolderBrowserDialog1.SelectedPath
                 Число_изображений_в_папке = 0
                 Dim Массив_Файлы() As String = Directory.GetFiles(Выбранная_папка_с_изображениями)
+                ReDim Изображения(Массив_Файлы.Length - 1)
                 For Each Файл As String In Массив_Файлы
                     If Path.GetExtension(Файл) = ".BMP" Or Path.GetExtension(Файл) = ".bmp" _
                     Or Path.GetExtension(Файл) = ".jpg" Or Path.GetExtension(Файл) = ".JPG" _
