@@ -15,6 +15,10 @@ Public Class Player
     Public Form As FSXAudioplayer.Form1
     Private ReadOnly folders As New List(Of String)
 
+    Public Sub New()
+        ClearSettings()
+    End Sub
+
     ''' <summary>Opens the window as the program does at its start, closing the one before.</summary>
     Public Function Start() As FSXAudioplayer.Form1
         If Form IsNot Nothing Then Form.Dispose()
@@ -50,11 +54,11 @@ Public Class Player
         Loop While watch.ElapsedMilliseconds < milliseconds
     End Sub
 
-    ''' <summary>Runs the message loop until the condition holds, five seconds at most.</summary>
-    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+    ''' <summary>Runs the message loop until the condition holds, for the given seconds at most.</summary>
+    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 5) As Boolean
         Dim watch = Diagnostics.Stopwatch.StartNew()
         Do Until condition()
-            If watch.ElapsedMilliseconds > 5000 Then Return False
+            If watch.ElapsedMilliseconds > seconds * 1000 Then Return False
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
@@ -124,23 +128,38 @@ Public Class Player
         Return captions
     End Function
 
-    ''' <summary>Picks the folder in the folder dialog and presses "+".</summary>
-    Public Function AddFolder(ByVal folder As String) As List(Of String)
+    ''' <summary>
+    ''' Presses the button that opens the folder dialog and picks the folder there; returns the
+    ''' captions of the messages shown after it.
+    ''' </summary>
+    Public Function ChooseFolder(ByVal button As Button, ByVal folder As String) As IEnumerable(Of String)
         Form.FolderBrowserDialog1.SelectedPath = folder
-        Return PressOk(AddressOf Form.AddFolder.PerformClick)
+        Return PressOk(Sub() Press(button)).Skip(1)
     End Function
 
-    Public Sub Click(ByVal control As Control, Optional ByVal x As Integer = 0)
-        Dim onClick = GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        If TypeOf control Is Label Then
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
-        Else
-            onClick.Invoke(control, {New MouseEventArgs(MouseButtons.Left, 1, x, 100, 0)})
-        End If
+    ''' <summary>Shows the button's tab, as the user does, and clicks the button.</summary>
+    Public Sub Press(ByVal button As Button)
+        Dim page = button.Parent
+        Do Until TypeOf page Is TabPage
+            page = page.Parent
+        Loop
+        Form.TabControl1.SelectedTab = CType(page, TabPage)
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Raises a control's event as Windows Forms does, through its protected On... method.</summary>
+    Public Shared Sub Fire(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>A left click on the cover at the given X.</summary>
+    Public Sub ClickCover(ByVal x As Integer)
+        Fire(Form.PictureBox_Обложка, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, x, 100, 0))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Form IsNot Nothing Then Form.Dispose()
+        ClearSettings()
         For Each folder In folders
             Directory.Delete(folder, True)
         Next

@@ -5,10 +5,6 @@ Public Class StartTests
 
     Private ReadOnly player As New Player
 
-    Public Sub New()
-        Player.ClearSettings()
-    End Sub
-
     <Fact>
     Public Sub Start_restores_the_history_the_saved_folder_and_the_settings_without_playing()
         Dim music = player.MusicFolder(("b.mp3", Nothing, 1), ("a.wav", Nothing, 1))
