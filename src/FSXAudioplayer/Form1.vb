@@ -282,11 +282,11 @@ Public Class Form1
         Loop
         reader.Close()
         ' The widest path sets the drop-down width at 5.8 pixels per character; a 40-character
-        ' path gives 232 pixels.
+        ' path gives 232 pixels. An empty history gives 1, the least width that the ComboBox takes.
         For i1 As Integer = 0 To i - 1
             If Массив_папки(i1) > Макс_длина Then Макс_длина = Массив_папки(i1)
         Next
-        Длина_выпадающего_списка = CInt(Макс_длина * 5.8)
+        Длина_выпадающего_списка = Math.Max(CInt(Макс_длина * 5.8), 1)
     End Function
 
     Private Function количество_аудио_файлов_в_папке(ByVal папка As String) As Integer
