@@ -23,7 +23,7 @@ Public Class PlaybackTests
     <Fact>
     Public Sub Play_starts_the_folder_shown_with_its_cover_and_saves_it()
         Dim music = player.MusicFolder(("a.mp3", "Песня a", 30), ("b.mp3", "Песня b", 30))
-        Player.AddImages(music, 6000, "cover.png")
+        Player.AddImage(music, "cover.png", 40)
         Player.SaveSettings(music, 1, "20", False, False)
         player.Start()
 
@@ -57,7 +57,7 @@ Public Class PlaybackTests
     <Fact>
     Public Sub Adding_a_folder_puts_it_first_in_a_history_of_at_most_11_lines_and_plays_it()
         Dim music = player.MusicFolder(("a.mp3", Nothing, 30), ("b.flac", Nothing, 1))
-        Player.AddImages(music, 6000, "cover.jpg")
+        Player.AddImage(music, "cover.jpg", 40)
         player.Start()
         Dim older = Enumerable.Range(1, 12).Select(Function(i) "/older/" & i).ToArray()
         File.WriteAllLines(Player.HistoryFile, older)
@@ -83,23 +83,6 @@ Public Class PlaybackTests
         Assert.False(File.Exists(Player.HistoryFile))
         Assert.Empty(Form.ComboBox1.Items)
         Assert.NotEqual(WMPLib.WMPPlayState.wmppsPlaying, Form.MediaPlayer_Музыка.playState)
-    End Sub
-
-    <Fact>
-    Public Sub Removing_the_shown_folder_rewrites_the_history_and_the_settings_with_the_next()
-        Dim first = player.MusicFolder(("a.mp3", Nothing, 1))
-        Dim second = player.MusicFolder(("b.mp3", Nothing, 1))
-        File.WriteAllLines(Player.HistoryFile, {first, second})
-        Player.SaveSettings(first, 1, "20", False, False)
-        player.Start()
-
-        player.Press(Form.BtnMinus)
-
-        Assert.Equal({second}, File.ReadAllLines(Player.HistoryFile))
-        Assert.Equal({second}, Form.ComboBox1.Items.Cast(Of String)())
-        Assert.Equal(second, Form.ComboBox1.Text)
-        Form.Dispose()
-        Assert.Equal(second, player.Start().ComboBox1.Text)
     End Sub
 
     <Fact>

@@ -89,16 +89,15 @@ Public Class Player
         Return folder
     End Function
 
-    ''' <summary>Adds solid-colour png images to the folder, padded to the given size in bytes.</summary>
-    Public Shared Sub AddImages(ByVal folder As String, ByVal bytes As Integer, ParamArray names As String())
-        For Each name In names
-            Using image As New Bitmap(40, 30)
-                image.Save(Path.Combine(folder, name), Imaging.ImageFormat.Png)
-            End Using
-            Using stream = File.Open(Path.Combine(folder, name), FileMode.Append)
-                stream.Write(New Byte(bytes) {}, 0, bytes)
-            End Using
-        Next
+    ''' <summary>Adds a blank image of the given width, padded to the given size in bytes.</summary>
+    Public Shared Sub AddImage(ByVal folder As String, ByVal name As String, ByVal width As Integer, Optional ByVal bytes As Integer = 6000)
+        Dim file = Path.Combine(folder, name)
+        Using image As New Bitmap(width, 30)
+            image.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        Using stream = IO.File.Open(file, FileMode.Append)
+            stream.SetLength(bytes)
+        End Using
     End Sub
 
     Public Function NewFolder() As String

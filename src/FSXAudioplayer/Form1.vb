@@ -83,7 +83,9 @@ Public Class Form1
             FileGet(1, Поверх_всех_окон, 4)
             FileGet(1, Не_показывать_обложку, 5)
             FileClose(1)
-            Me.Opacity = Прозрачность 'устанавливаем прозрачность
+            ' The slider's rule, as in TrackBar1_Scroll: the window is 0.1 more opaque than the
+            ' stored value.
+            Me.Opacity = 0.1 + Прозрачность 'устанавливаем прозрачность
             ' The stored opacity is the slider value divided by 10. For example, 0.7 gives 6.9,
             ' which CInt rounds back to 7.
             Me.TrackBar1.Value = CInt(Прозрачность * 10 - 0.1)
@@ -682,7 +684,6 @@ Public Class Form1
             ElseIf e.X > 210 Then 'нажатие на правый боок картинки для выбования следующей
                 If Изображение_в_слайдшоу = 0 Then
                     Изображение_в_слайдшоу += 1
-                    Aдаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
                 End If
                 If Изображение_в_слайдшоу = Число_изображений_в_папке Then
                     Aдаптированный_вывод_картинки(Изображения(0))
@@ -777,8 +778,8 @@ Public Class Form1
     End Sub
 
     Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
-        ' A slider value of 5 gives opacity 0.6 on screen but is stored as 0.5. A value of 10
-        ' gives 1.1, which the Opacity property limits to 1.
+        ' A slider value of 5 gives opacity 0.6 on screen and is stored as 0.5; Form1_Load adds
+        ' the 0.1 back. A value of 10 gives 1.1, which the Opacity property limits to 1.
         Me.Opacity = 0.1 + TrackBar1.Value / 10 'устанавливаем прозрачность.
         If Файл_Lastfolder_освобожден Then
             FileOpen(1, Последняя_проигрываемая_папка, OpenMode.Random, , , 154)
