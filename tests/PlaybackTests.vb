@@ -1,15 +1,5 @@
-Imports System.Linq
-
 Public Class PlaybackTests
-    Implements IDisposable
-
-    Private ReadOnly player As New Player
-
-    Private ReadOnly Property Form As FSXAudioplayer.Form1
-        Get
-            Return player.Form
-        End Get
-    End Property
+    Inherits PlayerTests
 
     Private Function Playing() As Boolean
         Return Form.MediaPlayer_Музыка.playState = WMPLib.WMPPlayState.wmppsPlaying
@@ -21,11 +11,10 @@ Public Class PlaybackTests
     End Function
 
     <Fact>
-    Public Sub Play_starts_the_folder_shown_with_its_cover_and_saves_it()
+    Public Sub Play_starts_the_folder_shown_with_its_cover()
         Dim music = player.MusicFolder(("a.mp3", "Песня a", 30), ("b.mp3", "Песня b", 30))
         Player.AddImage(music, "cover.png", 40)
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
+        player.StartWith(music)
 
         player.Press(Form.Play)
 
@@ -50,7 +39,6 @@ Public Class PlaybackTests
         Assert.True(Player.WaitFor(Function() Form.Label1_tag.Text = "= Вторая ="))
         Assert.Equal("1/1", Form.Label_номер_количество.Text)
         Assert.Equal(1, Form.PictureBox_Обложка.BackgroundImage.Width)
-        Form.Dispose()
         Assert.Equal(second, player.Start().ComboBox1.Text)
     End Sub
 
@@ -88,8 +76,7 @@ Public Class PlaybackTests
     <Fact>
     Public Sub One_track_repeats_and_the_arrows_step_to_its_neighbours()
         Dim music = player.MusicFolder(("a.mp3", "Песня a", 1), ("b.mp3", "Песня b", 1), ("c.mp3", "Песня c", 1))
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
+        player.StartWith(music)
 
         Form.ComboBox2.SelectedIndex = 0
         Assert.True(Player.WaitFor(Function() Form.Label1_tag.Text = TagOf(0)))
@@ -112,9 +99,7 @@ Public Class PlaybackTests
     <Fact>
     Public Sub The_countdown_holds_on_pause_goes_on_after_it_and_stop_shows_the_duration()
         Dim music = player.MusicFolder(("a.mp3", "Песня", 8))
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
-        player.Press(Form.Play)
+        player.PlayFolder(music)
         Assert.True(Player.WaitFor(Function() Form.Label_timer.Text = "00:08"))
         Assert.Equal("= Песня =", Form.Label1_tag.Text)
         Assert.Equal("1/1", Form.Label_номер_количество.Text)
@@ -135,9 +120,7 @@ Public Class PlaybackTests
     <Fact>
     Public Sub A_click_on_the_tag_switches_between_the_title_and_the_file_name()
         Dim music = player.MusicFolder(("track.mp3", "Название", 30))
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
-        player.Press(Form.Play)
+        player.PlayFolder(music)
         Assert.True(Player.WaitFor(Function() Form.Label1_tag.Text = "= Название ="))
 
         Player.Fire(Form.Label1_tag, "OnClick", EventArgs.Empty)
@@ -150,9 +133,7 @@ Public Class PlaybackTests
     Public Sub A_tag_longer_than_the_label_scrolls_and_starts_again()
         Dim title = "Очень длинное название этой песни"
         Dim music = player.MusicFolder(("a.mp3", title, 30))
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
-        player.Press(Form.Play)
+        player.PlayFolder(music)
         Assert.True(Player.WaitFor(Function() Form.Label1_tag.Text = "= " & title & " ="))
 
         Player.Pump(1500)
@@ -185,9 +166,7 @@ Public Class PlaybackTests
     <Fact>
     Public Sub A_theme_plays_on_the_music_player_and_blanks_the_track_number()
         Dim music = player.MusicFolder(("a.mp3", "Песня", 30))
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
-        player.Press(Form.Play)
+        player.PlayFolder(music)
         Assert.True(Player.WaitFor(Function() Form.Label_номер_количество.Text = "1/1"))
 
         player.Press(Form.Theme3)
@@ -196,9 +175,5 @@ Public Class PlaybackTests
         Assert.Equal(Path.GetFullPath("FSX03.mp3"), Form.MediaPlayer_Музыка.currentMedia.sourceURL)
         Assert.Equal("", Form.Label_номер_количество.Text)
         Assert.Equal("00:01", Form.Label_timer.Text)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        player.Dispose()
     End Sub
 End Class

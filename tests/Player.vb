@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ' One window at a time: the tests share the settings files and the display.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -25,6 +23,19 @@ Public Class Player
         Form = New FSXAudioplayer.Form1()
         Form.Show()
         Pump(100)
+        Return Form
+    End Function
+
+    ''' <summary>Starts the program with the folder saved as its last one.</summary>
+    Public Function StartWith(ByVal music As String, Optional ByVal pause As String = "20") As FSXAudioplayer.Form1
+        SaveSettings(music, 1, pause, False, False)
+        Return Start()
+    End Function
+
+    ''' <summary>Starts the program with the folder saved as its last one and presses "Пуск".</summary>
+    Public Function PlayFolder(ByVal music As String, Optional ByVal pause As String = "20") As FSXAudioplayer.Form1
+        StartWith(music, pause)
+        Press(Form.Play)
         Return Form
     End Function
 
@@ -162,5 +173,22 @@ Public Class Player
         For Each folder In folders
             Directory.Delete(folder, True)
         Next
+    End Sub
+End Class
+
+''' <summary>A test class with its own player, disposed after each test.</summary>
+Public MustInherit Class PlayerTests
+    Implements IDisposable
+
+    Protected ReadOnly player As New Player
+
+    Protected ReadOnly Property Form As FSXAudioplayer.Form1
+        Get
+            Return player.Form
+        End Get
+    End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        player.Dispose()
     End Sub
 End Class

@@ -1,15 +1,5 @@
-Imports System.Linq
-
 Public Class SlideshowTests
-    Implements IDisposable
-
-    Private ReadOnly player As New Player
-
-    Private ReadOnly Property Form As FSXAudioplayer.Form1
-        Get
-            Return player.Form
-        End Get
-    End Property
+    Inherits PlayerTests
 
     Private Function Shown() As Integer
         Return Form.PictureBox_Обложка.BackgroundImage.Width
@@ -24,9 +14,7 @@ Public Class SlideshowTests
         For Each width In widths
             Player.AddImage(music, width & ".png", width)
         Next
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
-        player.Press(Form.Play)
+        player.PlayFolder(music)
         Return Directory.GetFiles(music, "*.png").Select(Function(file) CInt(Path.GetFileNameWithoutExtension(file))).ToArray()
     End Function
 
@@ -36,9 +24,7 @@ Public Class SlideshowTests
         Player.AddImage(music, "a.png", 41)
         Player.AddImage(music, "b.png", 42, 5120)
         Player.AddImage(music, "c.jpg", 43)
-        Player.SaveSettings(music, 1, "1", False, False)
-        player.Start()
-        player.Press(Form.Play)
+        player.PlayFolder(music, "1")
 
         Dim seen As New HashSet(Of Integer)
         For i = 1 To 40
@@ -62,7 +48,7 @@ Public Class SlideshowTests
 
     <Fact>
     Public Sub Another_folder_gives_its_images_and_a_folder_without_any_gives_the_message()
-        Dim order = PlayFolderWithImages(41)
+        PlayFolderWithImages(41)
         Dim images = player.NewFolder()
         Player.AddImage(images, "a.bmp", 50)
         Player.AddImage(images, "small.png", 60, 1000)
@@ -124,9 +110,5 @@ Public Class SlideshowTests
         Assert.Equal(New Point(0, 196), Form.MediaPlayer_Музыка.Location)
         Assert.True(Player.WaitFor(Function() Form.MediaPlayer_Музыка.Location = hidden, 3))
         Assert.True(hidden.Y >= Form.TabPage5.Height)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        player.Dispose()
     End Sub
 End Class

@@ -1,9 +1,5 @@
-Imports System.Linq
-
 Public Class StartTests
-    Implements IDisposable
-
-    Private ReadOnly player As New Player
+    Inherits PlayerTests
 
     <Fact>
     Public Sub Start_restores_the_history_the_saved_folder_and_the_settings_without_playing()
@@ -48,8 +44,7 @@ Public Class StartTests
         Dim first = player.MusicFolder(("a.mp3", Nothing, 1))
         Dim second = player.MusicFolder(("b.mp3", Nothing, 1))
         File.WriteAllLines(Player.HistoryFile, {first, second})
-        Player.SaveSettings(first, 1, "20", False, False)
-        Dim form = player.Start()
+        Dim form = player.StartWith(first)
 
         player.Press(form.BtnMinus)
 
@@ -63,8 +58,7 @@ Public Class StartTests
     Public Sub Removing_the_last_folder_leaves_an_empty_history_that_the_next_start_takes()
         Dim music = player.MusicFolder(("a.mp3", Nothing, 1))
         File.WriteAllLines(Player.HistoryFile, {music})
-        Player.SaveSettings(music, 1, "20", False, False)
-        player.Start()
+        player.StartWith(music)
 
         player.Press(player.Form.BtnMinus)
 
@@ -98,9 +92,5 @@ Public Class StartTests
         Assert.True(form.CheckBox_Cover.Checked)
         Assert.Equal(5, form.TrackBar1.Value)
         Assert.Equal(0.6, form.Opacity, 3)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        player.Dispose()
     End Sub
 End Class
