@@ -77,7 +77,7 @@ Public Class Player
     End Function
 
     ''' <summary>
-    ''' A folder of silent mp3 files, each a copy of the shipped placeholder repeated to last about
+    ''' A folder of silent mp3 files, each the shipped placeholder (0.78 s) repeated to last about
     ''' the given seconds, with the title tag written by TagLibSharp where one is given.
     ''' </summary>
     Public Function MusicFolder(ParamArray tracks As (File As String, Title As String, Seconds As Integer)()) As String
@@ -102,11 +102,11 @@ Public Class Player
 
     ''' <summary>Adds a blank image of the given width, padded to the given size in bytes.</summary>
     Public Shared Sub AddImage(ByVal folder As String, ByVal name As String, ByVal width As Integer, Optional ByVal bytes As Integer = 6000)
-        Dim file = Path.Combine(folder, name)
+        Dim target = Path.Combine(folder, name)
         Using image As New Bitmap(width, 30)
-            image.Save(file, Imaging.ImageFormat.Png)
+            image.Save(target, Imaging.ImageFormat.Png)
         End Using
-        Using stream = IO.File.Open(file, FileMode.Append)
+        Using stream = File.Open(target, FileMode.Append)
             stream.SetLength(bytes)
         End Using
     End Sub
