@@ -19,6 +19,7 @@ Public Class StartTests
         Assert.True(form.CheckBox_Cover.Checked)
         Assert.Equal("7", form.TextBox_пауза_в_слайдшоу.Text)
         Assert.Equal(7000, form.Timer_слайдшоу.Interval)
+        Assert.StartsWith("FSX Player", form.RichTextBox1.Text)
         Player.Pump(200)
         Assert.NotEqual(WMPLib.WMPPlayState.wmppsPlaying, form.MediaPlayer_Музыка.playState)
     End Sub
