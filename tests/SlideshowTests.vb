@@ -102,13 +102,11 @@ Public Class SlideshowTests
     <Fact>
     Public Sub Moving_the_mouse_over_the_cover_shows_the_player_which_hides_again()
         PlayFolderWithImages(41)
-        Player.Pump(3000)
-        Dim hidden = Form.MediaPlayer_Музыка.Location
+        Dim hidden As New Point(0, Form.TabPage5.Height)
 
         Player.Fire(Form.PictureBox_Обложка, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 100, 100, 0))
 
         Assert.Equal(New Point(0, 196), Form.MediaPlayer_Музыка.Location)
         Assert.True(Player.WaitFor(Function() Form.MediaPlayer_Музыка.Location = hidden, 3))
-        Assert.True(hidden.Y >= Form.TabPage5.Height)
     End Sub
 End Class
