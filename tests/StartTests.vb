@@ -25,6 +25,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub The_tab_headers_stand_above_the_pages_and_a_click_on_one_opens_its_tab()
+        Dim form = player.Start()
+        Dim header = form.TabControl1.GetTabRect(1)
+
+        Assert.True(header.Height > 0)
+        Assert.True(form.TabPage5.Top >= header.Bottom)
+        Player.Fire(form.TabControl1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, header.X + 5, header.Y + header.Height \ 2, 0))
+        Assert.Same(form.TabPage4, form.TabControl1.SelectedTab)
+    End Sub
+
+    <Fact>
     Public Sub A_saved_folder_that_no_longer_exists_is_dropped_from_the_history_and_the_settings()
         Dim music = player.MusicFolder(("a.mp3", Nothing, 1))
         Dim gone = Path.Combine(music, "gone")

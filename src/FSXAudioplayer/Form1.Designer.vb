@@ -550,6 +550,7 @@ Partial Class Form1
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.Size = New System.Drawing.Size(246, 252)
         Me.TabPage5.TabIndex = 5
+        Me.TabPage5.Text = " "
         '
         'MediaPlayer_Музыка
         '
