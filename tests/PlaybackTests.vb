@@ -14,6 +14,9 @@ Public Class PlaybackTests
     Public Sub Play_starts_the_folder_shown_with_its_cover()
         Dim music = player.MusicFolder(("a.mp3", "Песня a", 30), ("b.mp3", "Песня b", 30))
         Player.AddImage(music, "cover.png", 40)
+        player.Start()
+        player.Press(Form.Play)
+        Assert.Same(Form.TabPage4, Form.TabControl1.SelectedTab)
         player.StartWith(music)
 
         player.Press(Form.Play)
@@ -120,13 +123,15 @@ Public Class PlaybackTests
     <Fact>
     Public Sub A_click_on_the_tag_switches_between_the_title_and_the_file_name()
         Dim music = player.MusicFolder(("track.mp3", "Название", 30))
-        player.PlayFolder(music)
-        Assert.True(Player.WaitFor(Function() Form.Label1_tag.Text = "= Название ="))
+        player.StartWith(music)
+        Player.Fire(Form.Label1_tag, "OnClick", EventArgs.Empty)
+        player.Press(Form.Play)
+        Assert.True(Player.WaitFor(Function() Form.Label1_tag.Text = "= track.mp3 ="))
 
         Player.Fire(Form.Label1_tag, "OnClick", EventArgs.Empty)
-        Assert.Equal("= track.mp3 =", Form.Label1_tag.Text)
-        Player.Fire(Form.Label1_tag, "OnClick", EventArgs.Empty)
         Assert.Equal("= Название =", Form.Label1_tag.Text)
+        Player.Fire(Form.Label1_tag, "OnClick", EventArgs.Empty)
+        Assert.Equal("= track.mp3 =", Form.Label1_tag.Text)
     End Sub
 
     <Fact>

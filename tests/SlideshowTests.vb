@@ -69,9 +69,11 @@ Public Class SlideshowTests
         Dim order = PlayFolderWithImages(41, 42, 43)
         Assert.True(Player.WaitFor(Function() Form.MediaPlayer_Музыка.playState = WMPLib.WMPPlayState.wmppsPlaying))
         Assert.Equal(order(0), Shown())
+        Dim first = Form.PictureBox_Обложка.BackgroundImage
 
         player.ClickCover(230)
         Assert.Equal(order(1), Shown())
+        Assert.Throws(Of ArgumentException)(Function() first.Width)
         player.ClickCover(230)
         Assert.Equal(order(2), Shown())
         player.ClickCover(230)
@@ -79,7 +81,7 @@ Public Class SlideshowTests
         player.ClickCover(10)
         Assert.Equal(order(2), Shown())
         player.ClickCover(10)
-        Assert.Equal(order(0), Shown())
+        Assert.Equal(order(1), Shown())
 
         player.ClickCover(100)
         Assert.Equal(WMPLib.WMPPlayState.wmppsPaused, Form.MediaPlayer_Музыка.playState)

@@ -68,6 +68,9 @@ Public Class StartTests
 
     <Fact>
     Public Sub Removing_the_last_folder_leaves_an_empty_history_that_the_next_start_takes()
+        player.Start()
+        player.Press(player.Form.BtnMinus)
+        Assert.Empty(File.ReadAllLines(Player.HistoryFile))
         Dim music = player.MusicFolder(("a.mp3", Nothing, 1))
         File.WriteAllLines(Player.HistoryFile, {music})
         player.StartWith(music)

@@ -149,14 +149,19 @@ Public Class Form1
     Private Sub Сохраняем_настройки_в_файл()
         If Файл_Lastfolder_освобожден Then
             FileOpen(1, Последняя_проигрываемая_папка, OpenMode.Random, , , 154)
-            FilePut(1, ComboBox1.Text, 1)
-            ' Written as Double because Form1_Load reads record 2 into the Double Прозрачность. A
-            ' slider value of 7 is written as 0.7.
-            FilePut(1, TrackBar1.Value / 10, 2)
-            FilePut(1, TextBox_пауза_в_слайдшоу.Text, 3)
-            FilePut(1, Поверх_всех_окон, 4)
-            FilePut(1, Не_показывать_обложку, 5)
-            FileClose(1)
+            ' A value longer than the record throws; Finally still closes file number 1, so later
+            ' saves can open it again.
+            Try
+                FilePut(1, ComboBox1.Text, 1)
+                ' Written as Double because Form1_Load reads record 2 into the Double Прозрачность.
+                ' A slider value of 7 is written as 0.7.
+                FilePut(1, TrackBar1.Value / 10, 2)
+                FilePut(1, TextBox_пауза_в_слайдшоу.Text, 3)
+                FilePut(1, Поверх_всех_окон, 4)
+                FilePut(1, Не_показывать_обложку, 5)
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
 
@@ -221,20 +226,24 @@ Public Class Form1
         ' A picture whose longer side exceeds the shorter by more than 5% keeps its proportions
         ' with Zoom; a near-square one is stretched to fill. 1000×900 gives 1.11 and Zoom, and
         ' 1000×980 gives 1.02 and Stretch. A square image takes the second branch with ratio 1.
-        If System.Drawing.Image.FromFile(Картинка).Width > System.Drawing.Image.FromFile(Картинка).Height Then
-            If (System.Drawing.Image.FromFile(Картинка).Width / System.Drawing.Image.FromFile(Картинка).Height) > 1.05 Then
+        ' The file is loaded once and shown; the picture it replaces is disposed, which releases
+        ' that file.
+        Dim Изображение As Image = Drawing.Image.FromFile(Картинка)
+        If Изображение.Width > Изображение.Height Then
+            If (Изображение.Width / Изображение.Height) > 1.05 Then
                 PictureBox_Обложка.BackgroundImageLayout = ImageLayout.Zoom
             Else
                 PictureBox_Обложка.BackgroundImageLayout = ImageLayout.Stretch
             End If
         Else
-            If (System.Drawing.Image.FromFile(Картинка).Height / System.Drawing.Image.FromFile(Картинка).Width) > 1.05 Then
+            If (Изображение.Height / Изображение.Width) > 1.05 Then
                 PictureBox_Обложка.BackgroundImageLayout = ImageLayout.Zoom
             Else
                 PictureBox_Обложка.BackgroundImageLayout = ImageLayout.Stretch
             End If
         End If
-        PictureBox_Обложка.BackgroundImage = Drawing.Image.FromFile(Картинка)
+        PictureBox_Обложка.BackgroundImage.Dispose()
+        PictureBox_Обложка.BackgroundImage = Изображение
     End Sub
 
     Private Sub Создание_плейлиста_радиостанции_из_папки()
@@ -258,7 +267,7 @@ Public Class Form1
     End Sub
 
     Private Sub Создание_плейлиста_терминала_из_папки()
-        TerminalList = Me.MediaPlayer_Радиообмен.newPlaylist("TerminalPlaylist", "")
+        TerminalList = Me.MediaPlayer_Терминал.newPlaylist("TerminalPlaylist", "")
         Dim Массив_Файлы() As String = Directory.GetFiles(Вокзал_папка)
         For Each Файл As String In Массив_Файлы
             If Path.GetExtension(Файл) = ".mp3" Or Path.GetExtension(Файл) = ".MP3" _
@@ -423,6 +432,8 @@ Public Class Form1
     End Sub
 
     Private Sub Кнопка_Пуск_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Play.Click
+        ' An empty or missing folder, as on a first start, has nothing to list or play.
+        If Not Directory.Exists(ComboBox1.Text) Then Exit Sub
         Сохраняем_настройки_в_файл()
         Список_файлов(ComboBox1.Text)
         Создание_плейлиста_из_папки()
@@ -432,6 +443,7 @@ Public Class Form1
             Aдаптированный_вывод_картинки(Изображения(0))
             Timer_слайдшоу.Enabled = True
         Else
+            PictureBox_Обложка.BackgroundImage.Dispose()
             PictureBox_Обложка.BackgroundImage = My.Resources.Cover
         End If
         TabControl1.SelectedTab = TabPage5
@@ -484,10 +496,11 @@ Public Class Form1
                 Создание_плейлиста_из_папки()
                 Сохраняем_настройки_в_файл()
                 включена_тема_FSX = False
-                If Число_изображений_в_папке > 0 Then
+                If Число_изображений_в_папке > 0 And Не_показывать_обложку = False Then
                     Aдаптированный_вывод_картинки(Изображения(0))
                     Timer_слайдшоу.Enabled = True
                 Else
+                    PictureBox_Обложка.BackgroundImage.Dispose()
                     PictureBox_Обложка.BackgroundImage = My.Resources.Cover
                 End If
                 TabControl1.SelectedTab = TabPage5
@@ -499,14 +512,16 @@ Public Class Form1
     Private Sub Кнопка_Удалить_папку_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMinus.Click
         Dim Массив_папки(60) As String
         Dim i As Integer = 0
-        ' Expects the history file to exist; StreamReader throws FileNotFoundException otherwise.
-        ' Every line equal to the folder box text is dropped, duplicates included.
-        Dim reader As New StreamReader(История_папок)
-        Do While reader.Peek <> -1
-            Массив_папки(i) = reader.ReadLine
-            i = i + 1
-        Loop
-        reader.Close()
+        ' A missing history, as before the first folder is added, reads as empty. Every line
+        ' equal to the folder box text is dropped, duplicates included.
+        If File.Exists(История_папок) Then
+            Dim reader As New StreamReader(История_папок)
+            Do While reader.Peek <> -1
+                Массив_папки(i) = reader.ReadLine
+                i = i + 1
+            Loop
+            reader.Close()
+        End If
         ComboBox1.Items.Clear()
         Dim writer As New StreamWriter(История_папок)
         For i1 As Integer = 0 To i - 1
@@ -638,6 +653,7 @@ Public Class Form1
             Aдаптированный_вывод_картинки(Изображения(0))
             Timer_слайдшоу.Enabled = True
         Else
+            PictureBox_Обложка.BackgroundImage.Dispose()
             PictureBox_Обложка.BackgroundImage = My.Resources.Cover
         End If
         TabControl1.SelectedTab = TabPage5
@@ -681,6 +697,8 @@ Public Class Form1
                     Изображение_в_слайдшоу = Число_изображений_в_папке - 1
                     Aдаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
                 End If
+                ' The counter is left one past the image now shown, as the tick leaves it.
+                Изображение_в_слайдшоу += 1
             ElseIf e.X > 210 Then 'нажатие на правый боок картинки для выбования следующей
                 If Изображение_в_слайдшоу = 0 Then
                     Изображение_в_слайдшоу += 1
@@ -732,6 +750,8 @@ Public Class Form1
         Else
             Показывать_ID3_тэг = True
         End If
+        ' Before the first track there is nothing to show; the choice applies to the next track.
+        If MediaPlayer_Музыка.currentMedia Is Nothing Then Exit Sub
         If Показывать_ID3_тэг Then
             Label1_tag.Text = "= " & ID3_тэг_последней_проигрываемой_песни & " ="
         Else
@@ -769,6 +789,7 @@ Public Class Form1
         If CheckBox_Cover.Checked Then
             Не_показывать_обложку = True
             Timer_слайдшоу.Enabled = False
+            PictureBox_Обложка.BackgroundImage.Dispose()
             PictureBox_Обложка.BackgroundImage = My.Resources.Cover
         Else
             Не_показывать_обложку = False
