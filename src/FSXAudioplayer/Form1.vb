@@ -593,7 +593,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub AxWindowsMediaPlayer4_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles MediaPlayer_Музыка.PlayStateChange
+    Private Sub MediaPlayer_Музыка_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles MediaPlayer_Музыка.PlayStateChange
         If Me.MediaPlayer_Музыка.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             'песня только началась
             Оставшееся_время_проигрывания = Me.MediaPlayer_Музыка.currentMedia.duration
@@ -733,7 +733,7 @@ Public Class Form1
         Timer_на_скрытие_плеера.Enabled = True
     End Sub
 
-    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer_на_скрытие_плеера.Tick
+    Private Sub Timer_на_скрытие_плеера_Tick(sender As Object, e As EventArgs) Handles Timer_на_скрытие_плеера.Tick
         Таймер_3_секунды += 1
         ' Timer_на_скрытие_плеера ticks every 1000 ms. Each mouse move resets the count without
         ' restarting the timer, so the player moves to Point0 one to two seconds after the last
@@ -763,7 +763,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBox_пауза_в_слайдшоу.TextChanged
+    Private Sub TextBox_пауза_в_слайдшоу_TextChanged(sender As Object, e As EventArgs) Handles TextBox_пауза_в_слайдшоу.TextChanged
         Dim Пауза As Integer
         ' The upper bound keeps the millisecond product inside Integer: 2147483 × 1000 =
         ' 2,147,483,000, below 2,147,483,647. Text that fails the check leaves the old interval
@@ -785,7 +785,7 @@ Public Class Form1
         Сохраняем_настройки_в_файл()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Cover.CheckedChanged
+    Private Sub CheckBox_Cover_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_Cover.CheckedChanged
         If CheckBox_Cover.Checked Then
             Не_показывать_обложку = True
             Timer_слайдшоу.Enabled = False
@@ -809,7 +809,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer_остаток_песни.Tick
+    Private Sub Timer_остаток_песни_Tick(sender As Object, e As EventArgs) Handles Timer_остаток_песни.Tick
         Оставшееся_время_проигрывания -= 1
         Label_timer.Text = формат_минуты_секунды(Оставшееся_время_проигрывания)
     End Sub
