@@ -222,7 +222,7 @@ Public Class Form1
         Me.MediaPlayer_Музыка.Ctlcontrols.play()
     End Sub
 
-    Private Sub Aдаптированный_вывод_картинки(ByVal Картинка As String)
+    Private Sub Адаптированный_вывод_картинки(ByVal Картинка As String)
         ' A picture whose longer side exceeds the shorter by more than 5% keeps its proportions
         ' with Zoom; a near-square one is stretched to fill. 1000×900 gives 1.11 and Zoom, and
         ' 1000×980 gives 1.02 and Stretch. A square image takes the second branch with ratio 1.
@@ -440,7 +440,7 @@ Public Class Form1
         ComboBox2.Text = ""
         включена_тема_FSX = False
         If Число_изображений_в_папке > 0 And Не_показывать_обложку = False Then
-            Aдаптированный_вывод_картинки(Изображения(0))
+            Адаптированный_вывод_картинки(Изображения(0))
             Timer_слайдшоу.Enabled = True
         Else
             PictureBox_Обложка.BackgroundImage.Dispose()
@@ -497,7 +497,7 @@ Public Class Form1
                 Сохраняем_настройки_в_файл()
                 включена_тема_FSX = False
                 If Число_изображений_в_папке > 0 And Не_показывать_обложку = False Then
-                    Aдаптированный_вывод_картинки(Изображения(0))
+                    Адаптированный_вывод_картинки(Изображения(0))
                     Timer_слайдшоу.Enabled = True
                 Else
                     PictureBox_Обложка.BackgroundImage.Dispose()
@@ -585,7 +585,7 @@ Public Class Form1
                     End If
                 Next
                 If Число_изображений_в_папке > 0 Then
-                    Aдаптированный_вывод_картинки(Изображения(0))
+                    Адаптированный_вывод_картинки(Изображения(0))
                     Timer_слайдшоу.Enabled = True
                     TabControl1.SelectedTab = TabPage5
                 End If
@@ -650,7 +650,7 @@ Public Class Form1
         ComboBox2.Text = ""
         включена_тема_FSX = False
         If Число_изображений_в_папке > 0 And Не_показывать_обложку = False Then
-            Aдаптированный_вывод_картинки(Изображения(0))
+            Адаптированный_вывод_картинки(Изображения(0))
             Timer_слайдшоу.Enabled = True
         Else
             PictureBox_Обложка.BackgroundImage.Dispose()
@@ -692,10 +692,10 @@ Public Class Form1
                 ' it wraps to the last image.
                 If Изображение_в_слайдшоу > 1 Then
                     Изображение_в_слайдшоу -= 2
-                    Aдаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
+                    Адаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
                 Else
                     Изображение_в_слайдшоу = Число_изображений_в_папке - 1
-                    Aдаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
+                    Адаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
                 End If
                 ' The counter is left one past the image now shown, as the tick leaves it.
                 Изображение_в_слайдшоу += 1
@@ -704,10 +704,10 @@ Public Class Form1
                     Изображение_в_слайдшоу += 1
                 End If
                 If Изображение_в_слайдшоу = Число_изображений_в_папке Then
-                    Aдаптированный_вывод_картинки(Изображения(0))
+                    Адаптированный_вывод_картинки(Изображения(0))
                     Изображение_в_слайдшоу = 0
                 Else
-                    Aдаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
+                    Адаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
                     Изображение_в_слайдшоу += 1
                 End If
             End If
@@ -841,7 +841,7 @@ Public Class Form1
         ' the tick only resets it, so with 3 images the third stays up for two intervals. With no
         ' images, 0 < 0 fails and every tick just resets the counter.
         If Изображение_в_слайдшоу < Число_изображений_в_папке Then
-            Aдаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
+            Адаптированный_вывод_картинки(Изображения(Изображение_в_слайдшоу))
             Изображение_в_слайдшоу += 1
         Else
             Изображение_в_слайдшоу = 0
