@@ -17,7 +17,7 @@ Public Class Form1
     Dim Число_файлов_в_папке, Число_изображений_в_папке As Integer
     Dim newList, RadioList, TerminalList As WMPLib.IWMPPlaylist
     Dim Файл_Lastfolder_освобожден As Boolean
-    Dim Point0, Point1 As Point
+    Dim Место_скрытого_плеера, Место_плеера As Point
     Dim Прозрачность As Double
     Dim Путь As String
     Dim Оставшееся_время_проигрывания As Integer
@@ -26,7 +26,7 @@ Public Class Form1
     Dim Показывать_ID3_тэг As Boolean
     Dim ID3_тэг_последней_проигрываемой_песни As String
     Dim включена_тема_FSX As Boolean
-    Dim Таймер_3_секунды As Integer
+    Dim Секунды_без_движения_мыши As Integer
     Dim Длинный_тэг As String
     Dim Минимальная_длина_тэга_до_автоскроллинга As Integer
     Dim пауза_до_скроллинга, пауза_после_скроллинга As Integer
@@ -36,7 +36,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Restores the history and settings, lists the saved folder without starting playback, and
-    ''' parks the music player at Point0.
+    ''' parks the music player at Место_скрытого_плеера.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Userfolder = Application.UserAppDataPath
@@ -44,8 +44,8 @@ Public Class Form1
         Последняя_проигрываемая_папка = Path.Combine(Userfolder, "Lastfolder")
         Радио_папка = "Radio"
         Вокзал_папка = "Terminal"
-        Point1 = MediaPlayer_Музыка.Location
-        Point0 = New Point(0, TabPage5.Height)
+        Место_плеера = MediaPlayer_Музыка.Location
+        Место_скрытого_плеера = New Point(0, TabPage5.Height)
         Минимальная_длина_тэга_до_автоскроллинга = CInt(Label1_tag.Width / 5.8)
         ' Missing folders are removed from the history before it fills the folder list.
         If File.Exists(История_папок) Then
@@ -102,7 +102,7 @@ Public Class Form1
         End If
         Me.FolderBrowserDialog1.SelectedPath = Путь
         Me.MediaPlayer_Музыка.Ctlcontrols.stop()
-        Me.MediaPlayer_Музыка.Location = Point0
+        Me.MediaPlayer_Музыка.Location = Место_скрытого_плеера
         ' Длина_выпадающего_списка opens the history without checking that it exists, so it is
         ' called only when the file is there.
         If File.Exists(История_папок) Then
@@ -218,7 +218,7 @@ Public Class Form1
         Me.MediaPlayer_Музыка.currentPlaylist = newList
         Me.MediaPlayer_Музыка.settings.setMode("Loop", True)
         Me.MediaPlayer_Музыка.Height = 44
-        Me.MediaPlayer_Музыка.Location = Point1
+        Me.MediaPlayer_Музыка.Location = Место_плеера
         Me.MediaPlayer_Музыка.Ctlcontrols.play()
     End Sub
 
@@ -664,7 +664,7 @@ Public Class Form1
         MediaPlayer_Музыка.URL = ComboBox1.Text & "\" & ComboBox2.Text
         MediaPlayer_Музыка.settings.setMode("Loop", True)
         MediaPlayer_Музыка.Height = 44
-        MediaPlayer_Музыка.Location = Point1
+        MediaPlayer_Музыка.Location = Место_плеера
         MediaPlayer_Музыка.Ctlcontrols.play()
         включена_тема_FSX = False
     End Sub
@@ -727,19 +727,18 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox_Обложка_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox_Обложка.MouseMove
-        ' Point1 is where the player is shown; Point0 is where it is moved to hide it.
-        Me.MediaPlayer_Музыка.Location = Point1
-        Таймер_3_секунды = 0
+        Me.MediaPlayer_Музыка.Location = Место_плеера
+        Секунды_без_движения_мыши = 0
         Timer_на_скрытие_плеера.Enabled = True
     End Sub
 
     Private Sub Timer_на_скрытие_плеера_Tick(sender As Object, e As EventArgs) Handles Timer_на_скрытие_плеера.Tick
-        Таймер_3_секунды += 1
+        Секунды_без_движения_мыши += 1
         ' Timer_на_скрытие_плеера ticks every 1000 ms. Each mouse move resets the count without
-        ' restarting the timer, so the player moves to Point0 one to two seconds after the last
-        ' move.
-        If Таймер_3_секунды = 2 Then
-            Me.MediaPlayer_Музыка.Location = Point0
+        ' restarting the timer, so the player moves to Место_скрытого_плеера one to two seconds
+        ' after the last move.
+        If Секунды_без_движения_мыши = 2 Then
+            Me.MediaPlayer_Музыка.Location = Место_скрытого_плеера
             Timer_на_скрытие_плеера.Enabled = False
         End If
     End Sub
