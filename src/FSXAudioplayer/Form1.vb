@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Media
 Namespace FSXAudioplayer
 ''' <summary>
 ''' Main window: folder playback with its own playlist, a cover slideshow, four more players for
@@ -7,9 +6,6 @@ Namespace FSXAudioplayer
 ''' История_папок.
 ''' </summary>
 Public Class Form1
-    Dim Шумы_в_аэропорту, Объявления_в_аэровокзале As String
-    Dim Тема1, Тема2, Тема3, Тема4, Тема5, Тема6, Тема7, Тема8 As String
-    Dim Композиция1, Композиция2, Композиция3, Композиция4 As String
     Public Userfolder As String
     Dim История_папок, Последняя_проигрываемая_папка As String
     Dim Выбранная_папка, Радио_папка, Вокзал_папка As String
@@ -51,11 +47,9 @@ Public Class Form1
         If File.Exists(История_папок) Then
             Удаление_несуществующих_путей_из_файла_folder()
             Dim reader As New StreamReader(История_папок)
-            Dim i As Integer = 1
             Do While reader.Peek <> -1
                 Выбранная_папка = reader.ReadLine
                 Me.ComboBox1.Items.Add(Выбранная_папка)
-                i = i + 1
             Loop
             reader.Close()
         End If
